@@ -80,9 +80,10 @@ Public Class frmClientes
         txtCP.DataBindings.Add(New Binding("Text", bs, "CP", True))
     End Sub
 
-    Private Sub bs_PositionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles bs.PositionChanged
+    Private Sub bs_PositionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles bs.PositionChanged, bs.ListChanged
         ' Position is zero-based, so position 0 of 5 rows reads "Pedido 1 de 5". An empty list
-        ' reads "Pedido 0 de 0".
+        ' reads "Pedido 0 de 0". ListChanged keeps the count right where a deletion leaves Position
+        ' as it was, which raises no PositionChanged under Mono.
         lblPosición.Text = "Pedido " & bs.Position + 1 & " de " & bs.Count
     End Sub
 
@@ -137,6 +138,8 @@ Public Class frmClientes
                 ' This discards every pending change in the table, including edits made before the
                 ' failing row. Rows that Update had already written stay in the file.
                 ds.Tables("Clientes").RejectChanges()
+                ' Mono does not show the rejected values in the bound boxes until the bindings are reset.
+                bs.ResetBindings(False)
             End Try
         End If
     End Sub
@@ -172,6 +175,8 @@ Public Class frmClientes
 
         'Se agrega un nuevo registro
         bs.AddNew()
+        ' Mono's AddNew leaves Position on the former record; .NET moves to the new row, as here.
+        bs.Position = bs.Count - 1
     End Sub
 
     Private Sub btnCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelar.Click
