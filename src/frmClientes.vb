@@ -55,8 +55,9 @@ Public Class frmClientes
         Dim Clave(0) As DataColumn
         Clave(0) = New DataColumn
         Clave(0) = ds.Tables("Clientes").Columns("IdCliente")
-        ' With IdCliente as the primary key, a repeated id raises ConstraintException when the row
-        ' is committed by EndEdit. Both btnActualizar and FormClosing catch that exception.
+        ' With IdCliente as the primary key, a repeated id raises ConstraintException, and an empty one
+        ' NoNullAllowedException, when the row is committed by EndEdit. Both btnActualizar and
+        ' FormClosing catch their common base, DataException.
         ds.Tables("Clientes").PrimaryKey = Clave
 
         'Se crea una comando generador
@@ -122,7 +123,7 @@ Public Class frmClientes
         Try
             'Se confirman los cambios
             bs.EndEdit()
-        Catch ex As System.Data.ConstraintException
+        Catch ex As System.Data.DataException
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
         End Try
 
@@ -223,9 +224,9 @@ Public Class frmClientes
         Try
             'Se confirman los cambios
             bs.EndEdit()
-        Catch ex As System.Data.ConstraintException
+        Catch ex As System.Data.DataException
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
-            ' The form stays open so the duplicate key can be corrected.
+            ' The form stays open so the repeated or empty key can be corrected.
             e.Cancel = True
             Exit Sub
         End Try
@@ -234,9 +235,9 @@ Public Class frmClientes
         If ds.GetChanges Is Nothing = False Then
             If MessageBox.Show("¿Guardar las modificaciones pendientes?", Me.Text, _
             MessageBoxButtons.YesNo, MessageBoxIcon.Asterisk, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
-                ' This runs the same save as Actualizar. If that save fails, its error is shown
-                ' and changes are rejected, but the form still closes.
-                btnActualizar.PerformClick()
+                ' This runs the same save as Actualizar, also while Nuevo has disabled its button.
+                ' If that save fails, its error is shown and changes are rejected, but the form still closes.
+                btnActualizar_Click(btnActualizar, EventArgs.Empty)
             End If
         End If
     End Sub

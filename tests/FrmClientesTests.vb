@@ -111,7 +111,8 @@ Public Class FrmClientesTests
 
     Private Sub Nuevo(ByVal id As String)
         frm.btnNuevo.PerformClick()
-        Escribir(frm.txtIdCliente, id)
+        ' An empty id is one the user leaves untouched.
+        If id <> "" Then Escribir(frm.txtIdCliente, id)
         Escribir(frm.txtApellidos, "Ortega Paz")
         Escribir(frm.txtNombre, "Elena")
         frm.btnAceptar.PerformClick()
@@ -137,9 +138,9 @@ Public Class FrmClientesTests
         Assert.IsTrue(frm.btnNuevo.Enabled And Not frm.btnAceptar.Visible)
     End Sub
 
-    <Test>
-    Public Sub IdRepetidoMuestraElErrorYNoEscribe()
-        Nuevo("3")
+    <TestCase("3"), TestCase("")>
+    Public Sub IdRepetidoOVacíoMuestraElErrorYNoEscribe(ByVal id As String)
+        Nuevo(id)
         StringAssert.Contains("IdCliente", Responder("OK", AddressOf frm.btnActualizar.PerformClick))
         Assert.AreEqual(5L, Consultar("SELECT COUNT(*) FROM Clientes"))
         Assert.AreEqual("Sánchez Gil", Consultar("SELECT Apellidos FROM Clientes WHERE IdCliente = 3"))
@@ -162,8 +163,16 @@ Public Class FrmClientesTests
     End Sub
 
     <Test>
-    Public Sub CerrarConIdRepetidoDejaLaVentanaAbierta()
-        Nuevo("3")
+    Public Sub CerrarDuranteUnNuevoGuardaElCliente()
+        frm.btnNuevo.PerformClick()
+        Escribir(frm.txtIdCliente, "6")
+        Responder("Yes", AddressOf frm.Close)
+        Assert.AreEqual(6L, Consultar("SELECT COUNT(*) FROM Clientes"))
+    End Sub
+
+    <TestCase("3"), TestCase("")>
+    Public Sub CerrarConIdRepetidoOVacíoDejaLaVentanaAbierta(ByVal id As String)
+        Nuevo(id)
         StringAssert.Contains("IdCliente", Responder("OK", AddressOf frm.Close))
         Assert.IsTrue(frm.Visible)
     End Sub
