@@ -50,8 +50,11 @@ Public Class FrmClientesTests
                 Next
             End Sub
         reloj.Start()
-        accion()
-        reloj.Stop()
+        Try
+            accion()
+        Finally
+            reloj.Dispose()
+        End Try
         Return texto
     End Function
 
