@@ -220,7 +220,7 @@ Public Class frmClientes
         btnAceptar.Visible = False
     End Sub
 
-    Private Sub frmGestiónClientes_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmClientes_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
             'Se confirman los cambios
             bs.EndEdit()
