@@ -53,7 +53,6 @@ Public Class frmClientes
 
         'Se define una clave para la tabla Clientes
         Dim Clave(0) As DataColumn
-        Clave(0) = New DataColumn
         Clave(0) = ds.Tables("Clientes").Columns("IdCliente")
         ' With IdCliente as the primary key, a repeated id raises ConstraintException, and an empty one
         ' NoNullAllowedException, when the row is committed by EndEdit. Both btnActualizar and
