@@ -8,7 +8,7 @@ Public Class frmClientes
     ''' The file must sit next to the executable. The Jet 4.0 provider is only available to 32-bit
     ''' processes.
     ''' </summary>
-    Dim nombreBBDD As Object = Application.StartupPath & "\Ejemplo.mdb"
+    Dim nombreBBDD As String = Application.StartupPath & "\Ejemplo.mdb"
     Private WithEvents bs As New BindingSource
     Dim PosiciónActual As Long
 
